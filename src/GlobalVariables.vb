@@ -99,16 +99,16 @@ Public Class GlobalVariables
             End If
             ' Every handler runs for every command and checks InputTxt itself, even after the exit
             ' branch. An exception in one skips the rest and is discarded by the Catch below.
-            Help.f()
-            HDD.d()
+            Help.Help()
+            HDD.ShowDrive()
             URL.URLS()
             ProgramFiles.Programs()
-            Time.g()
-            GoogleSearch.c()
+            Time.Time()
+            GoogleSearch.Search()
             FoxNews.Fox()
             Cnn.CNN()
-            Google.b()
-            Facebook.a()
+            Google.Google()
+            Facebook.Facebook()
             Memory.Mem()
             Version.TelberioVer()
         Catch ex As Exception
