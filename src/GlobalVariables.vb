@@ -44,7 +44,8 @@ Public Class GlobalVariables
             PFXP = XP
         ElseIf Directory.Exists(PFX64) Then
             Wx64 = PFX64
-        ElseIf PFXP = XP Then
+        End If
+        If PFXP = XP Then
             WXP = Drive + "Program Files"
         End If
     End Sub
