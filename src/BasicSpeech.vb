@@ -1,7 +1,7 @@
 Public Class BasicSpeech
     Inherits GlobalVariables
     Public Shared Sub Basic()
-        ' Repeats while Voice1 is True. Each pass adds both reply lines and speaks the apology.
+        ' Runs once while Voice1 is True: adds both reply lines, speaks the apology, clears Voice1.
         While Voice1 = True
             frmInput.ListBoxShow.Items.Add(vbCr & _
                 "I Cannot Provide You Data For That Command, or ")
@@ -9,12 +9,13 @@ Public Class BasicSpeech
             frmInput.ListBoxShow.TopIndex = _
                  frmInput.ListBoxShow.Items.Count - 1
             compVoice.Speak("I'm Sorry, I Cannot Provide You Data For That Command, or, I Have No Responce To That Yet.")
+            Voice1 = False
         End While
     End Sub
 
     ''' <summary>
-    ''' Speaks the welcome and the command list while Voice1 is True. It never sets Minimum or
-    ''' Maximum and uses the bar's existing range.
+    ''' Speaks the welcome and the command list once while Voice1 is True, then clears Voice1. It
+    ''' never sets Minimum or Maximum and uses the bar's existing range.
     ''' </summary>
     Public Shared Sub Speech()
         While Voice1 = True
@@ -41,9 +42,10 @@ Public Class BasicSpeech
                             "Memory or Mem - Shows your current available RAM and Total amount of Ram," & _
                             "Time - Shows Your Current Time In 12hr Format," & _
                             "And, Programs - Shows Your Most Common Program Files Folder.")
-            ' Shows 6 after the command list. The value then moves on by 5 for the next pass.
+            ' Shows 6 after the command list. The value then moves on by 5.
             frmInput.ProgressBar1.Value = value
             value = value + 5
+            Voice1 = False
         End While
     End Sub
 End Class

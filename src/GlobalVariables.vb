@@ -25,8 +25,7 @@ Public Class GlobalVariables
     Public Shared Voice As Boolean = False
     Public Shared Voice1 As Boolean = False
     ''' <summary>
-    ''' Created once when the class is first used, so every voice toggle works on this same thread
-    ''' object.
+    ''' Replaced by a new thread each time the voice is turned on, as a thread starts only once.
     ''' </summary>
     Public Shared BasicS As New Threading.Thread(AddressOf BasicSpeech.Speech)
     Public Shared BasicB As New Threading.Thread(AddressOf BasicSpeech.Basic)
@@ -99,7 +98,7 @@ Public Class GlobalVariables
                 End If
             End If
             ' Every handler runs for every command and checks InputTxt itself, even after the exit
-            ' branch. An exception in one skips the rest and is discarded by the Catch below.
+            ' branch. An exception in one skips the rest and goes on to the caller's error message.
             Help.Help()
             HDD.ShowDrive()
             URL.URLS()
@@ -113,6 +112,7 @@ Public Class GlobalVariables
             Memory.Mem()
             Version.TelberioVer()
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 End Class

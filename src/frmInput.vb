@@ -39,8 +39,8 @@ Public Class frmInput
             Speak.Refresh()
             GlobalVariables.compVoice.Speak("Voice is now active.")
             Try
-                ' A Thread object can be started only once; the empty Catch absorbs the exception
-                ' a second Start raises.
+                ' A Thread object can be started only once, so each turn on starts a new one.
+                GlobalVariables.BasicS = New Threading.Thread(AddressOf BasicSpeech.Speech)
                 GlobalVariables.BasicS.Start()
             Catch
             End Try

@@ -119,20 +119,20 @@ Public Class FormTests
     End Sub
 
     ''' <summary>
-    ''' Under Mono the browser hand-off throws: the plain commands end inside Reply's Try, !Search
-    ''' and !URL in their own message box.
+    ''' Under Mono the browser hand-off throws: the plain commands end in the window's Error 101
+    ''' message box, !Search and !URL in their own.
     ''' </summary>
     <Theory>
-    <InlineData("Facebook", vbCr & "Let me get your browser going.", 0)>
-    <InlineData("google.com", vbCr & "Let me get your browser going.", 0)>
-    <InlineData("News CNN", "Opening CNN NEWS.", 0)>
-    <InlineData("News FOXNEWS", "Opening FOX NEWS.", 0)>
-    <InlineData("!Search blue whales", vbCr & "Let me get your browser going.", 1)>
-    <InlineData("!URL example.com", vbCr & "Let me get your browser going.", 1)>
-    Public Sub BrowserCommandsShowTheirLineUpToHandOff(command As String, line As String, boxCount As Integer)
+    <InlineData("Facebook", vbCr & "Let me get your browser going.", "Error 101")>
+    <InlineData("google.com", vbCr & "Let me get your browser going.", "Error 101")>
+    <InlineData("News CNN", "Opening CNN NEWS.", "Error 101")>
+    <InlineData("News FOXNEWS", "Opening FOX NEWS.", "Error 101")>
+    <InlineData("!Search blue whales", vbCr & "Let me get your browser going.", "Somethings wrong with the database or the text you entered.")>
+    <InlineData("!URL example.com", vbCr & "Let me get your browser going.", "Somethings wrong with the database or the text you entered.")>
+    Public Sub BrowserCommandsShowTheirLineUpToHandOff(command As String, line As String, box As String)
         Assert.Equal({line}, Run(command))
-        Assert.Equal(boxCount, boxes)
-        If boxCount = 1 Then Assert.Equal("Somethings wrong with the database or the text you entered.", boxText)
+        Assert.Equal(1, boxes)
+        Assert.Equal(box, boxText)
     End Sub
 
     <Fact>
@@ -162,11 +162,22 @@ Public Class FormTests
         Try
             Assert.True(GlobalVariables.Voice)
             Assert.Equal(Drawing.Color.Blue, form.Speak.ForeColor)
+            ' The introduction is spoken once: its thread ends while the voice stays on.
+            Assert.True(GlobalVariables.BasicS.Join(20000))
         Finally
             Press(form.Speak)
         End Try
         Assert.False(GlobalVariables.Voice)
         Assert.Equal(Drawing.Color.Black, form.Speak.ForeColor)
+        ' Turned on again, it introduces itself again and leaves the counter at 11.
+        GlobalVariables.value = 0
+        Press(form.Speak)
+        Try
+            Assert.True(GlobalVariables.BasicS.Join(20000))
+            Assert.Equal(11, GlobalVariables.value)
+        Finally
+            Press(form.Speak)
+        End Try
     End Sub
 
     ''' <summary>
