@@ -266,23 +266,23 @@ Public Class GoogleSearch
         ' Contains is case-sensitive, so "!Search" or "!search" may appear anywhere in the text,
         ' but other casings such as "!SEARCH" are not recognised.
         If InputTxt.Contains("!Search") Or InputTxt.Contains("!search") Then
-            Dim strTemp1 As String
+            Dim searchUrl As String
             Dim lookFor As String = "!Search"
             Dim replaceWith As String = "https://www.google.com/search?q="
-            Dim lookFor1 As String = "!search"
+            Dim lookForLower As String = "!search"
             ' The Try covers building the URL and Process.Start, so a failed browser launch also
             ' ends in the message box. The bar is still reset afterwards because that reset sits
             ' outside the Try.
             Try
                 ' Both spellings are replaced in turn because Replace with its default comparison
                 ' matches case exactly.
-                strTemp1 = Replace(InputTxt, lookFor, replaceWith)
-                If strTemp1.Contains("!search") Then
-                    strTemp1 = Replace(strTemp1, lookFor1, replaceWith)
+                searchUrl = Replace(InputTxt, lookFor, replaceWith)
+                If searchUrl.Contains("!search") Then
+                    searchUrl = Replace(searchUrl, lookForLower, replaceWith)
                 End If
-                Dim queryStart As Integer = strTemp1.IndexOf(replaceWith)
+                Dim queryStart As Integer = searchUrl.IndexOf(replaceWith)
                 If queryStart >= 0 Then
-                    strTemp1 = replaceWith & Uri.EscapeDataString(strTemp1.Substring(queryStart + replaceWith.Length).Trim())
+                    searchUrl = replaceWith & Uri.EscapeDataString(searchUrl.Substring(queryStart + replaceWith.Length).Trim())
                 End If
                 value = 0
                 frmInput.ProgressBar1.Value = value
@@ -306,7 +306,7 @@ Public Class GoogleSearch
                 frmInput.ProgressBar1.Value = value
                 value = value + 1
                 frmInput.ProgressBar1.Value = value
-                Process.Start(strTemp1)
+                Process.Start(searchUrl)
                 frmInput.ListBoxShow.Items.Add(vbCr & "Your Search Should Be Open.")
                 frmInput.ListBoxShow.TopIndex = frmInput.ListBoxShow.Items.Count - 1
                 value = value + 1
