@@ -21,8 +21,6 @@ Public Class URL
 
             Try
                 Dim GotoSite As String
-                Dim strResult As String
-                Dim strWebSite As String
                 Dim strHttpSearch As String
                 Dim strReplacement As String
                 Dim strUpperSearch As String
@@ -34,10 +32,9 @@ Public Class URL
                     strReplacement = Nothing
                     ' Count -1 replaces every occurrence; vbBinaryCompare keeps the match
                     ' case-sensitive. A Nothing replacement deletes the match.
-                    strWebSite = Replace(InputTxt, _
+                    GotoSite = Replace(InputTxt, _
                         strHttpSearch, strReplacement, 1, -1,
                         vbBinaryCompare)
-                    GotoSite = strWebSite
                     If GotoSite.Contains("!URL") Or GotoSite.Contains("!url") Then
                         GotoSite = Replace(GotoSite, _
                             strSearch, strReplace, 1, -1,
@@ -46,10 +43,9 @@ Public Class URL
                 ElseIf InputTxt.Contains("HTTP://") Then
                     strUpperSearch = "HTTP://"
                     strUpperReplacement = Nothing
-                    strResult = Replace(InputTxt, _
+                    GotoSite = Replace(InputTxt, _
                         strUpperSearch, strUpperReplacement, 1, -1,
                         vbBinaryCompare)
-                    GotoSite = strResult
                     If GotoSite.Contains("!URL") Or GotoSite.Contains("!url") Then
                         GotoSite = Replace(GotoSite, _
                             strSearch, strReplace, 1, -1,
