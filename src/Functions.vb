@@ -20,7 +20,7 @@ Public Class Memory
         If InputTxt = "Memory" Or InputTxt = "memory" Or InputTxt = "mem" Or InputTxt = "Mem" Then
             ' Byte counts are divided down to megabytes and rounded down. For example, 8589934592
             ' bytes shows as 8192 MB.
-            frmInput.ListBoxShow.Items.Add("Free Memory: " & Math.Floor(CDec(My.Computer.Info.AvailablePhysicalMemory / 1024 / 1024)) & " MB " & "Total Memory: " & Math.Floor(CDec(My.Computer.Info.TotalPhysicalMemory / 1024 / 1024)) & " MB")
+            frmInput.ListBoxShow.Items.Add("Free Memory: " & Math.Floor(My.Computer.Info.AvailablePhysicalMemory / 1024 / 1024) & " MB " & "Total Memory: " & Math.Floor(My.Computer.Info.TotalPhysicalMemory / 1024 / 1024) & " MB")
             frmInput.ListBoxShow.TopIndex = frmInput.ListBoxShow.Items.Count - 1
 
         End If
